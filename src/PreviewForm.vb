@@ -76,7 +76,9 @@ Public Class PreviewForm
     Private Sub tsbRotLeft_Click(ByVal sender As Object, ByVal e As EventArgs) Handles tsbRotLeft.Click
         Dim img As Image
 
-        img = Me.picPreview.Image
+        ' Turned on a copy: once it has drawn an image, Mono's libgdiplus 6.1 leaves a flip undone
+        ' and crashes on turning a 24-bit one.
+        img = Me.picPreview.Image.Clone()
         img.RotateFlip(RotateFlipType.Rotate270FlipNone)
         ' Reassigning makes the box take up the new size and repaint.
         Me.picPreview.Image = img
@@ -88,7 +90,7 @@ Public Class PreviewForm
     Private Sub tsbRotRight_Click(ByVal sender As Object, ByVal e As EventArgs) Handles tsbRotRight.Click
         Dim img As Image
 
-        img = Me.picPreview.Image
+        img = Me.picPreview.Image.Clone()
         img.RotateFlip(RotateFlipType.Rotate90FlipNone)
         Me.picPreview.Image = img
         ' Rotation swaps width and height. Restarting from the origin keeps the old offset from
@@ -101,7 +103,7 @@ Public Class PreviewForm
     Private Sub tsbMirror_Click(ByVal sender As Object, ByVal e As EventArgs) Handles tsbMirror.Click
         Dim img As Image
 
-        img = Me.picPreview.Image
+        img = Me.picPreview.Image.Clone()
         img.RotateFlip(RotateFlipType.RotateNoneFlipX)
         Me.picPreview.Image = img
         CentreImage()
@@ -110,7 +112,7 @@ Public Class PreviewForm
     Private Sub tsbFlip_Click(ByVal sender As Object, ByVal e As EventArgs) Handles tsbFlip.Click
         Dim img As Image
 
-        img = Me.picPreview.Image
+        img = Me.picPreview.Image.Clone()
         ' Rotating 180 and mirroring gives a vertical flip. The size is unchanged, so the info
         ' text is not refreshed.
         img.RotateFlip(RotateFlipType.Rotate180FlipX)
