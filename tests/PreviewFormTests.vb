@@ -14,7 +14,7 @@ Public Class PreviewFormTests
 
         Using frm = Open(New Bitmap(40, 30))
             frm.Size = New Size(frm.Width + 101, frm.Height + 51)
-            Assert.Equal(New Point((frm.pnlImageContainer.Width - 40) \ 2, (frm.pnlImageContainer.Height - 30) \ 2), frm.picPreview.Location)
+            Assert.Equal(Centred(frm, 40, 30), frm.picPreview.Location)
         End Using
     End Sub
 
@@ -26,7 +26,7 @@ Public Class PreviewFormTests
             Assert.Equal(New Point(1, 0), RedAt(frm))
             Assert.Equal("Size: 2 x 3 pixels. Format: 24bppRgb", frm.tslblImageInfo.Text)
             Assert.Equal(New Size(2, 3), frm.picPreview.Size)
-            Assert.Equal(New Point((frm.pnlImageContainer.Width - 2) \ 2, (frm.pnlImageContainer.Height - 3) \ 2), frm.picPreview.Location)
+            Assert.Equal(Centred(frm, 2, 3), frm.picPreview.Location)
 
             frm.tsbRotLeft.PerformClick()
             Assert.Equal(New Point(0, 0), RedAt(frm))
@@ -56,7 +56,7 @@ Public Class PreviewFormTests
             frm.tsbStretch.PerformClick()
             Assert.Equal(DockStyle.None, frm.picPreview.Dock)
             Assert.Equal(New Size(40, 30), frm.picPreview.Size)
-            Assert.Equal(New Point((frm.pnlImageContainer.Width - 40) \ 2, (frm.pnlImageContainer.Height - 30) \ 2), frm.picPreview.Location)
+            Assert.Equal(Centred(frm, 40, 30), frm.picPreview.Location)
         End Using
     End Sub
 

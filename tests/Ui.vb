@@ -22,6 +22,11 @@ Friend Module Ui
         Return frm
     End Function
 
+    ''' <summary>Where an image of that size stands centred in the panel.</summary>
+    Function Centred(ByVal frm As PreviewForm, ByVal width As Integer, ByVal height As Integer) As Point
+        Return New Point((frm.pnlImageContainer.Width - width) \ 2, (frm.pnlImageContainer.Height - height) \ 2)
+    End Function
+
     ''' <summary>Where the red pixel of the shown image is now.</summary>
     Function RedAt(ByVal frm As PreviewForm) As Point
         Dim bmp As Bitmap = frm.picPreview.Image
