@@ -121,8 +121,8 @@ Public Class PreviewForm
     End Sub
 
     Private Sub tsbSave_Click(ByVal sender As Object, ByVal e As EventArgs) Handles tsbSave.Click
-        Dim frm As New SaveFileDialog
-        With frm
+        Dim dlg As New SaveFileDialog
+        With dlg
             .AddExtension = True
             .DefaultExt = "jpg"
             .Filter = "JPEG files (*.jpg)|*.jpg|GIF files (*.gif)|*.gif|PNG files (*.png)|*.png|Bitmap files (*.bmp)|*.bmp|TIFF files (*.tif)|*.tif;*.tiff"
