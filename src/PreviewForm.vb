@@ -164,7 +164,7 @@ Public Class PreviewForm
     Private Sub tsbAbout_Click(ByVal sender As Object, ByVal e As EventArgs) Handles tsbAbout.Click
         Dim message As New System.Text.StringBuilder
 
-        message.Append("SylaVik v" & FileVersionInfo.GetVersionInfo(Me.GetType().Assembly.Location).FileVersion.ToString() & vbCrLf)
+        message.Append("SylaVik v" & FileVersionInfo.GetVersionInfo(Me.GetType().Assembly.Location).FileVersion & vbCrLf)
         message.Append(vbCrLf)
         message.Append("Copyright © Jordan Sample, 2007" & vbCrLf)
         message.Append(vbCrLf)
